@@ -128,7 +128,7 @@ Partial Public Class Form2
             pb.pass = Password
             pb.GetBook()
             ComboBox1.Items.Clear()
-            For i = 0 To UBound(pb.name) - 1
+            For i = 0 To UBound(pb.name)
                 ComboBox1.Items.Add(pb.name(i) & " <" & pb.number(i) & ">")
             Next
         End If

@@ -4,13 +4,28 @@ Public Class LoginTests
     Sub WrongLoginStaysAndRightLoginOpensForm2WithCredits()
         Dim window As New Form1
         window.Show()
-        Assert.Equal("Wrong user name or password, please try again", Message(Sub() Assert.Null(LogIn(window, "alice", "wrong"))))
+        Assert.Equal("Wrong user name or password, please try again", Message(Sub() Assert.Null(LogIn(window, "bob", "wrong"))))
         Assert.True(window.Visible)
 
-        Dim main As Form2 = LogIn(window, "alice", "alice123")
+        Dim main As Form2 = LogIn(window, "bob", "bob123")
         Assert.False(window.Visible)
-        Assert.Equal("You have 25 Credits Remaining", main.Label4.Text)
-        Assert.Equal("P", main.CustType)
+        Assert.True(main.Visible)
+        Assert.Equal("You have 10 Credits Remaining", main.Label4.Text)
+        Assert.Equal("S", main.CustType)
         Assert.True(main.Verified)
+    End Sub
+
+    <Fact>
+    Sub RememberMeSavesTheLoginForTheNextLoginWindow()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("fenlaVo", False)
+        Dim window As New Form1
+        window.Show()
+        window.CheckBox1.Checked = True
+        LogIn(window, "carol", "carol123")
+
+        Dim nextStart As New Form1
+        nextStart.Show()
+        Assert.Equal("carol", nextStart.TextBox1.Text)
+        Assert.Equal("carol123", nextStart.TextBox2.Text)
     End Sub
 End Class
