@@ -14,8 +14,9 @@ Public Class phonebook
         ReDim name(UBound(lines))
         ReDim number(UBound(lines))
         For i As Integer = 0 To UBound(lines)
-            name(i) = Split(lines(i), vbTab)(0)
-            number(i) = Split(lines(i), vbTab)(1)
+            Dim fields() As String = Split(lines(i), vbTab)
+            name(i) = fields(0)
+            number(i) = fields(1)
         Next
     End Sub
 End Class

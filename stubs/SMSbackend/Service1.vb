@@ -17,8 +17,8 @@ Module Service1
 
     Sub Main()
         For Each line As String In IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "accounts.txt"))
-            Dim fields() As String = Split(line.Trim(), ",")
             If line.StartsWith("#") OrElse line.Trim() = "" Then Continue For
+            Dim fields() As String = Split(line.Trim(), ",")
             If fields.Length = 5 Then
                 Accounts(fields(0)) = New Account With {.Pass = fields(1), .Credits = CInt(fields(2)), .CustType = fields(3), .Verified = (fields(4) = "1")}
             Else
