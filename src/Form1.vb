@@ -20,7 +20,11 @@ Public Class Form1
         Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("fenlaVo\Login")
         If Not regKey Is Nothing Then
             TextBox1.Text = regKey.GetValue("User", "")
-            TextBox2.Text = regKey.GetValue("Pass", "")
+            Dim pass As Object = regKey.GetValue("Pass", "")
+            ' Form2.Login saves the password encrypted for this user; a plain one from an older save is shown as it is.
+            If TypeOf pass Is Byte() Then pass = Encoding.UTF8.GetString(ProtectedData.Unprotect(pass, Nothing, DataProtectionScope.CurrentUser))
+            TextBox2.Text = pass
+            regKey.Close()
         End If
     End Sub
 

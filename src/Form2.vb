@@ -27,7 +27,9 @@ Partial Public Class Form2
             regKey = Microsoft.Win32.Registry.CurrentUser
             regSubKey = regKey.CreateSubKey("fenlaVo\Login")
             regSubKey.SetValue("User", Username)
-            regSubKey.SetValue("Pass", Password)
+            ' The password is kept encrypted for this Windows user; Form1 decrypts it.
+            regSubKey.SetValue("Pass", ProtectedData.Protect(Encoding.UTF8.GetBytes(Password), Nothing, DataProtectionScope.CurrentUser))
+            regSubKey.Close()
         End If
 
     End Sub

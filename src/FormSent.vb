@@ -77,6 +77,7 @@ Public Class FormSent
         DataGrid1.TableStyles("Messages sent").GridColumnStyles(2).Width = 300
         DataGrid1.TableStyles("Messages sent").GridColumnStyles(3).Width = 100
 
+        RegKey.Close()
         RegKey = Nothing
     End Sub
 
@@ -84,19 +85,24 @@ Public Class FormSent
 
 
     ''' <summary>
-    ''' Maps a grid row back to its registry entry as Count minus the row. With Count 3, row 0 maps
-    ''' to entry 3, matching the reverse fill order.
+    ''' Maps a grid row back to its registry entry by the row's Serial, so a grid sorted by a
+    ''' column header still shows the clicked message. A row past the last one maps to entry 0,
+    ''' which holds nothing.
     ''' </summary>
     Private Sub ShowDetail(ByVal Count As Object)
+        ' The designer's Location raises LocationChanged in the constructor, before Username is set
+        ' and Load fills the grid.
+        If Table Is Nothing Then Exit Sub
         Dim RegKey As RegistryKey
 
         RegKey = Registry.CurrentUser
         RegKey = RegKey.CreateSubKey("SendSMS\" & Username & "\Sent")
 
-        Count = CType(Val(RegKey.GetValue("Count")), Object) - Count
+        If Count < Table.DefaultView.Count Then Count = DataGrid1(Count, 0) Else Count = 0
         Label2.Text = (RegKey.GetValue(CType(Count & "To", String)))
         Label3.Text = (RegKey.GetValue(CType(Count & "Body", String)))
         Label4.Text = (RegKey.GetValue(CType(Count & "Result", String)))
+        RegKey.Close()
     End Sub
 
     Private Sub DataGrid1_Navigate(ByVal sender As System.Object, ByVal ne As System.Windows.Forms.NavigateEventArgs) Handles DataGrid1.Navigate

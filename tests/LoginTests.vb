@@ -22,6 +22,7 @@ Public Class LoginTests
         window.Show()
         window.CheckBox1.Checked = True
         LogIn(window, "carol", "carol123")
+        Assert.NotEqual("carol123", Microsoft.Win32.Registry.CurrentUser.OpenSubKey("fenlaVo\Login").GetValue("Pass"))
 
         Dim nextStart As New Form1
         nextStart.Show()

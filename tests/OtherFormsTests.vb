@@ -15,6 +15,11 @@ Public Class OtherFormsTests
         Raise(dialog.DataGrid1, "OnClick", EventArgs.Empty)
         Assert.Equal("447700900011 First sent 1", dialog.Label2.Text & " " & dialog.Label3.Text & " " & dialog.Label4.Text)
 
+        ' Sorted by a column header, oldest first: row 1 is now the second message.
+        CType(CType(dialog.BindingContext(dialog.DataGrid1.DataSource, dialog.DataGrid1.DataMember), CurrencyManager).List, DataView).Sort = "Serial"
+        Raise(dialog.DataGrid1, "OnClick", EventArgs.Empty)
+        Assert.Equal("447700900012 Second sent 2", dialog.Label2.Text & " " & dialog.Label3.Text & " " & dialog.Label4.Text)
+
         dialog.Button1.PerformClick()
         Assert.True(dialog.IsDisposed)
     End Sub
