@@ -144,7 +144,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        MsgBox("Visit http://www.fenlavo.example for more info" & Chr(13) & "all (c) reserved www.fenlavo.example")
+        MsgBox("Visit http://www.fenlavo.example for more info" & vbCr & "all (c) reserved www.fenlavo.example")
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
