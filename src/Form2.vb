@@ -63,7 +63,7 @@ Partial Public Class Form2
             mLen = 140
         End If
         For i = 1 To Len(TextBox1.Text)
-            If AscW(Mid(TextBox1.Text, CInt(i), 1)) > 128 Then
+            If AscW(Mid(TextBox1.Text, i, 1)) > 128 Then
                 Label5.Text = "Message type : Unicode"
                 mLen = 70
                 If CustType = "P" Then mLen = 70 Else mLen = 50

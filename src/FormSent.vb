@@ -47,15 +47,15 @@ Public Class FormSent
         ' CreateSubKey opens the key or creates it, so a first run does not fail on a missing key.
         RegKey = RegKey.CreateSubKey("SendSMS\" & Username & "\Sent")
 
-        Dim i As Object = CType(Val(RegKey.GetValue("Count")), Object)
+        Dim i As Object = Val(RegKey.GetValue("Count"))
         ' Rows are filled from Count down to 1, so a Count of 3 gives Serial 3, 2, 1 in rows 0, 1,
         ' 2.
         Do Until i = 0
             Dim Row As DataRow = Table.NewRow()
             Row.Item("Serial") = i
-            Row.Item("To") = RegKey.GetValue(CType(i & "To", String))
-            Row.Item("Body") = RegKey.GetValue(CType(i & "Body", String))
-            Row.Item("Response") = RegKey.GetValue(CType(i & "Result", String))
+            Row.Item("To") = RegKey.GetValue(i & "To")
+            Row.Item("Body") = RegKey.GetValue(i & "Body")
+            Row.Item("Response") = RegKey.GetValue(i & "Result")
             i = i - 1
             Table.Rows.Add(Row)
         Loop
@@ -99,9 +99,9 @@ Public Class FormSent
         RegKey = RegKey.CreateSubKey("SendSMS\" & Username & "\Sent")
 
         If Count < Table.DefaultView.Count Then Count = DataGrid1(Count, 0) Else Count = 0
-        Label2.Text = (RegKey.GetValue(CType(Count & "To", String)))
-        Label3.Text = (RegKey.GetValue(CType(Count & "Body", String)))
-        Label4.Text = (RegKey.GetValue(CType(Count & "Result", String)))
+        Label2.Text = RegKey.GetValue(Count & "To")
+        Label3.Text = RegKey.GetValue(Count & "Body")
+        Label4.Text = RegKey.GetValue(Count & "Result")
         RegKey.Close()
     End Sub
 
